@@ -1304,37 +1304,37 @@ Public Class Form1
     Private Sub Button10_Click(ByVal sender As System.Object, _
                                  ByVal e As System.EventArgs) _
                                  Handles Button10.Click
-        回転("")
+        回転("l+x+r+")
     End Sub
     Private Sub Button12_Click(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) _
                                 Handles Button12.Click
-        回転("")
+        回転("t+y+u+")
     End Sub
     Private Sub Button16_Click(ByVal sender As System.Object, _
                                  ByVal e As System.EventArgs) _
                                  Handles Button16.Click
-        回転("")
+        回転("b+z+f+")
     End Sub
     Private Sub Button39_Click(ByVal sender As System.Object, _
                                  ByVal e As System.EventArgs) _
                                  Handles Button39.Click
-        回転("")
+        回転("l-x-r-")
     End Sub
     Private Sub Button36_Click(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) _
                                 Handles Button36.Click
-        回転("")
+        回転("t-y-u-")
     End Sub
     Private Sub Button13_Click(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) _
                                 Handles Button13.Click
-        回転("")
+        回転("b-z-f-")
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) _
                                 Handles Button7.Click
-        回転("")
+        回転("R+t+F-l+U+b+x-T+r+f-L+y+B-u+z+R-T-F+l-U-")
         TextBox3.Text = 文字列0
     End Sub
 #End Region
