@@ -715,7 +715,7 @@ Public Class Form1
         sw.Start()   'SW start
         文字列1 = ""
         Call 中心九駒揃(7)  '*****白
-        回転("")
+        回転(x90)
         Call 中心九駒揃(1)
         回転(z90)
         Call 中心九駒揃(4)  '****赤
@@ -733,7 +733,7 @@ Public Class Form1
             Dim i As Integer, j As Integer
             If z0(70).cx = 色 Then 回転(z90) ''fb
             If z0(74).cx = 色 Then 回転(zm90) '' 
-            If z0(82).cy = 色 Then 回転("") ''fb
+            If z0(82).cy = 色 Then 回転(x90 & x90) ''fb
             If z0(12).cz = 色 Then 回転(x90) ''fb
             If z0(132).cz = 色 Then 回転(xm90) ''fb
 
@@ -747,31 +747,31 @@ Public Class Form1
                 Next
                 For j = 1 To 2  '第一段駒配置解
                     If z0(6).cz = 色 Then
-                        回転("")
+                        回転("F+F+" & 中上Ⅹ)
                     End If
                     If z0(8).cz = 色 Then
-                        回転("")
+                        回転("F+" & 中上Ⅹ)
                     End If
                     If z0(16).cz = 色 Then
-                        回転("")
+                        回転("F-" & 中上Ⅹ)
                     End If
                     If z0(18).cz = 色 Then
                         回転(中上Ⅹ)
                     End If
                     If z0(51).cy = 色 Then
-                        回転("")
+                        回転("U+U+" & 底上Ⅹ)
                     End If
                     If z0(53).cy = 色 Then
-                        回転("")
+                        回転("U-" & 底上Ⅹ)
                     End If
                     If z0(111).cy = 色 Then
-                        回転("")
+                        回転("U+" & 底上Ⅹ)
                     End If
                     If z0(113).cy = 色 Then
                         回転(底上Ⅹ)
                     End If
                 Next
-                回転("")
+                回転(y90)
             Loop
             Do While Not (z0(32).cy = 色 And z0(61).cy = 色 And _
                        z0(63).cy = 色 And z0(92).cy = 色)
@@ -784,28 +784,28 @@ Public Class Form1
                         回転(中上十)
                     End If
                     If z0(7).cz = 色 Then
-                        回転("")
+                        回転("F+" & 中上十)
                     End If
                     If z0(17).cz = 色 Then
-                        回転("")
+                        回転("F-" & 中上十)
                     End If
                     If z0(11).cz = 色 Then
-                        回転("")
+                        回転("F+F+" & 中上十)
                     End If
                     If z0(83).cy = 色 Then
                         回転(底上十)
                     End If
                     If z0(112).cy = 色 Then
-                        回転("")
+                        回転("U+" & 底上十)
                     End If
                     If z0(52).cy = 色 Then
-                        回転("")
+                        回転("U-" & 底上十)
                     End If
                     If z0(81).cy = 色 Then
-                        回転("")
+                        回転("U+U+" & 底上十)
                     End If
                 Next
-                回転("")
+                回転(y90)
             Loop
         End With
     End Sub
