@@ -846,7 +846,7 @@ Public Class Form1
                     Case 21 : 回転("F+F+")
                     Case 50 : 回転("L+F+")
                     Case 54 : 回転("R+F-")
-                    Case 141 : 回転("")
+                    Case 141 : 回転("U+U+F+F+")
                 End Select
             End If
         Next
@@ -857,7 +857,7 @@ Public Class Form1
         ElseIf 同一駒(1, 54) = 0 Or 同一駒(1, 114) = 0 Then
             回転("R-B-")
         ElseIf 同一駒(1, 21) = 0 Or 同一駒(1, 23) = 0 Then
-            回転("")
+            回転("U+U+B+B+")
         ElseIf 同一駒(1, 141) = 0 Or 同一駒(1, 143) = 0 Then
             回転("B+B+")
         ElseIf 同一駒(1, 30) = 0 Or 同一駒(1, 90) = 0 Then
@@ -865,9 +865,9 @@ Public Class Form1
         ElseIf 同一駒(1, 34) = 0 Or 同一駒(1, 94) = 0 Then
             回転("R+B-")
         ElseIf 同一駒(1, 5) = 0 Or 同一駒(1, 15) = 0 Then
-            回転("")
+            回転("L+L+B+")
         ElseIf 同一駒(1, 9) = 0 Or 同一駒(1, 19) = 0 Then
-            回転("")
+            回転("R+R+B-")
         ElseIf 同一駒(1, 125) = 0 Or 同一駒(1, 135) = 0 Then
             回転("B+")
         ElseIf 同一駒(1, 129) = 0 Or 同一駒(1, 139) = 0 Then
@@ -884,24 +884,24 @@ Public Class Form1
         ElseIf 同一駒(3, 141) = 0 Or 同一駒(3, 143) = 0 Then
             回転("U+R+")
         ElseIf 同一駒(3, 30) = 0 Or 同一駒(3, 90) = 0 Then
-            回転("")
+            回転("L+L+U+U+R+")
         ElseIf 同一駒(3, 34) = 0 Or 同一駒(3, 94) = 0 Then
             回転("R-")
         ElseIf 同一駒(3, 5) = 0 Or 同一駒(3, 15) = 0 Then
-            回転("")
+            回転("L-U+U+R+")
         ElseIf 同一駒(3, 125) = 0 Or 同一駒(3, 135) = 0 Then
-            回転("")
+            回転("L+U+U+R+")
         ElseIf 同一駒(3, 129) = 0 Or 同一駒(3, 139) = 0 Then
             回転("R+R+")
         End If
     End Sub
     Private Sub 駒位置修正1()
         If z0(1).cy = z0(123).cz And z0(1).cz = z0(123).cy And z0(3).cy = z0(121).cz And z0(3).cz = z0(121).cy Then
-            回転("")
+            回転(反転2)
         ElseIf z0(1).cy = z0(121).cy And z0(1).cz = z0(121).cz And z0(3).cy = z0(123).cy And z0(3).cz = z0(123).cz Then
             回転(反転3)
         ElseIf z0(1).cy = z0(121).cy And z0(1).cz = z0(121).cz Then
-            回転("")
+            回転(反転5 & 反転2)
         End If
     End Sub
     Private Sub 駒位置修正2()
@@ -951,7 +951,7 @@ Public Class Form1
                     Case 21 : 回転("F+F+")
                     Case 50 : 回転("L+F+")
                     Case 54 : 回転("R+F-")
-                    Case 141 : 回転("")
+                    Case 141 : 回転("U+U+F+F+")
                 End Select
             End If
         Next
@@ -965,15 +965,15 @@ Public Class Form1
         ElseIf 同一駒(1, 142) = 0 Then
             回転("B+B+")
         ElseIf 同一駒(1, 80) = 0 Then
-            回転("")
+            回転("L-B+")
         ElseIf 同一駒(1, 84) = 0 Then
-            回転("")
+            回転("R-B-")
         ElseIf 同一駒(1, 22) = 0 Then
-            回転("")
+            回転("U+U+B+B+")
         ElseIf 同一駒(1, 10) = 0 Then
-            回転("")
+            回転("L+L+B+")
         ElseIf 同一駒(1, 14) = 0 Then
-            回転("")
+            回転("R+R+B-")
         ElseIf 同一駒(1, 60) = 0 Then
             回転("L+B+")
         ElseIf 同一駒(1, 64) = 0 Then
@@ -992,13 +992,13 @@ Public Class Form1
         ElseIf 同一駒(2, 21) = 0 Then
             回転("U-R+")
         ElseIf 同一駒(2, 50) = 0 Then
-            回転("")
+            回転("U+U+R+")
         ElseIf 同一駒(2, 125) = 0 Then
-            回転("")
+            回転("L+U+U+R+")
         ElseIf 同一駒(2, 5) = 0 Then
-            回転("")
+            回転("L-U+U+R+")
         ElseIf 同一駒(2, 30) = 0 Then
-            回転("")
+            回転("L+L+U+U+R+")
         End If
     End Sub
     Private Function 三駒揃(ByVal 駒1 As Integer, ByVal 駒2 As Integer) As Integer  
