@@ -1021,7 +1021,7 @@ Public Class Form1
         Select Case i
             Case 0, 1, 2, 5, 6, 7, 10, 11, 12 : 回転(x90)
             Case 120, 121, 122, 125, 126, 127, 130, 131, 132 : 回転(xm90)
-            Case 45, 46, 47, 75, 76, 77, 105, 106, 107 : 回転("")
+            Case 45, 46, 47, 75, 76, 77, 105, 106, 107 : 回転(x90 & x90)
             Case 29, 34, 39, 59, 64, 69, 89, 94, 99 : 回転(z90)
             Case 33, 38, 43, 63, 68, 73, 93, 98, 103 : 回転(zm90)
         End Select
@@ -1038,17 +1038,17 @@ Public Class Form1
             If pc0 = 144 Then : 回転("U+")    '右手左回転
             ElseIf pc0 = 20 Then : 回転("U-")    '右手左回転
             ElseIf pc0 = 140 Then : 回転("U+U+")    '右手左回転
-            ElseIf pc0 = 0 Then : 回転("")    '右手左回転
-            ElseIf pc0 = 4 Then : 回転("")    '右手左回転
-            ElseIf pc0 = 120 Then : 回転("")    '右手左回転
-            ElseIf pc0 = 124 Then : 回転("")    '右手左回転
+            ElseIf pc0 = 0 Then : 回転("L-U-L+")    '右手左回転
+            ElseIf pc0 = 4 Then : 回転("R-U-R+")    '右手左回転
+            ElseIf pc0 = 120 Then : 回転("L+U+U+L-")    '右手左回転
+            ElseIf pc0 = 124 Then : 回転("B+U+B-")    '右手左回転
             End If
             If z0(24).cx = 5 Then
-                回転("")
+                回転("R-U+R+")
             ElseIf z0(24).cy = 5 Then
-                回転("")
+                回転("R-U+U+R+U-R-U+R+")
             ElseIf z0(24).cz = 5 Then
-                回転("")
+                回転("F+U-F-")
             End If
             回転("T+")
         Next
@@ -1071,28 +1071,28 @@ Public Class Form1
         pcs = 駒番号(5, 9, z0(0).cz)
 
         Select Case pcs
-            Case 21, 22, 23 : 回転("")
-            Case 50, 80, 110 : 回転("U-") : 回転("")
-            Case 54, 84, 114 : 回転("U+") : 回転("")         'U+
-            Case 141, 142, 143 : 回転("U+U+") : 回転("")    'UU
-            Case 5, 10, 15 : 回転("")
-            Case 9, 14, 19 : 回転("")
-            Case 125, 130, 135 : 回転("")
+            Case 21, 22, 23 : 回転("F-t-y-u-F+")
+            Case 50, 80, 110 : 回転("U-") : 回転("F-t-y-u-F+")
+            Case 54, 84, 114 : 回転("U+") : 回転("F-t-y-u-F+")         'U+
+            Case 141, 142, 143 : 回転("U+U+") : 回転("F-t-y-u-F+")    'UU
+            Case 5, 10, 15 : 回転("t+y+u+t+y+u+")
+            Case 9, 14, 19 : 回転("t-y-u-")
+            Case 125, 130, 135 : 回転("t+y+u+")
             Case 129, 134, 139
             Case 1, 2, 3
-                If z0(1).cz = 5 Then 回転("")
-            Case 30, 60, 90 : 回転("")
-            Case 34, 64, 94 : 回転("")
-            Case 121, 122, 123 : 回転("")
+                If z0(1).cz = 5 Then 回転("F+t-y-u-F-")
+            Case 30, 60, 90 : 回転("T-F+t-y-u-F-T+")
+            Case 34, 64, 94 : 回転("T+F+t-y-u-F-T-")
+            Case 121, 122, 123 : 回転("T+T+F+t-y-u-F-T+T+")
         End Select
         If z0(129).cx = 5 Then
-            回転("")
+            回転("F-t+y+u+t+y+u+F+")
         Else
-            回転("")
+            回転("F+t+y+u+F-")
         End If
     End Sub
     Private Sub 解5()
-        回転("")
+        回転(x90 & x90)
         Do While 駒数("中段揃E") <> 4
             If 駒数("上段非赤E") <> 0 Then
                 Call 非赤駒to中段()
@@ -1110,7 +1110,7 @@ Public Class Form1
             回転("T+")
         Loop
         Do While z0(2).cz <> z0(7).cz
-            回転("")
+            回転("t+y+u+")
         Loop
         If z0(2).cy = z0(74).cx Then
             回転(右下)
@@ -1121,7 +1121,7 @@ Public Class Form1
     End Sub
     Private Sub 赤駒to中段()
         While Not (z0(9).cz <> z0(7).cz Or z0(9).cx <> z0(69).cx)
-            回転("")
+            回転(y90)
         End While
         回転(右下)
 
@@ -1130,14 +1130,14 @@ Public Class Form1
     Private Sub 解6()
         Select Case 駒数("上面赤E")
             Case 0
-                回転("")
+                回転(十字 & "T+" & 十字 & 十字)
             Case 2
                 If z0(1).cy = 4 And _
                     z0(121).cy = 4 Then
-                    回転("")
+                    回転("T+" & 十字 & 十字)
                 ElseIf z0(30).cy = 4 And _
                        z0(34).cy = 4 Then
-                    回転("")
+                    回転(十字 & 十字)
                 Else
                     Do While Not (z0(34).cy = 4 And _
                                 z0(121).cy = 4)
@@ -1164,7 +1164,7 @@ Public Class Form1
                         回転(右手)
                         Exit While
                     Else
-                        回転("")
+                        回転("T-" & 左手)
                         Exit While
                     End If
                 Case Else
@@ -1177,21 +1177,21 @@ Public Class Form1
                     Do While z0(4).cx <> z0(124).cx
                         回転("T+")
                     Loop
-                    回転("")
-                Case 0 : 回転("")
+                    回転(上隅1 & "T-" & 上隅0)
+                Case 0 : 回転(上隅0 & "T+T+" & 上隅1)
                 Case Else : Exit Sub
             End Select
         End If
         Do While 駒数("上段側面揃") <> 4
             Select Case 駒数("上段側面揃")
                 Case 0
-                    回転("")
+                    回転(右手 & "T+" & 左手 & "T-")
                 Case 1
                     色合せ("120Z=121Z", "T+")
                     If z0(34).cx = z0(4).cz Then
-                        回転("")
+                        回転(右手 & "T+" & 左手 & "T-")
                     Else
-                        回転("")
+                        回転(左手 & "T-" & 右手 & "T+")
                     End If
             End Select
         Loop
