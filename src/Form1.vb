@@ -664,6 +664,9 @@ Public Class Form1
             z0(i).cy = z1(i).cy
             z0(i).cz = z1(i).cz
             z0(i).vf = z1(i).vf
+            c0(i).cx = z1(i).cx
+            c0(i).cy = z1(i).cy
+            c0(i).cz = z1(i).cz
         Next
 
         For j = 0 To 144
