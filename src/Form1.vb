@@ -335,6 +335,8 @@ Public Class Form1
             Case 6 : g.FillPolygon(Brushes.Yellow, pn)
             Case 7 : g.FillPolygon(Brushes.White, pn)
         End Select
+        pen.Dispose()
+        g.Dispose()
     End Sub
 #End Region
 
