@@ -276,23 +276,23 @@ Public Class Form1
         Dim px1, px2, px3, px4, py1, py2, py3, py4 As Single
         If Mid(可視fl, 1, 1) = "1" Then
             投影変換(x, y, z, px1, py1)
-            投影変換(x, y, z - 45, px2, py2)
-            投影変換(x, y - 45, z - 45, px3, py3)
-            投影変換(x, y - 45, z, px4, py4)
+            投影変換(x, y, z - l, px2, py2)
+            投影変換(x, y - l, z - l, px3, py3)
+            投影変換(x, y - l, z, px4, py4)
             彩色(Cx, px1, py1, px2, py2, px3, py3, px4, py4)  ''''''
         End If
         If Mid(可視fl, 2, 1) = "1" Then
             投影変換(x, y, z, px1, py1)
-            投影変換(x, y, z - 45, px2, py2)
-            投影変換(x - 45, y, z - 45, px3, py3)
-            投影変換(x - 45, y, z, px4, py4)
+            投影変換(x, y, z - l, px2, py2)
+            投影変換(x - l, y, z - l, px3, py3)
+            投影変換(x - l, y, z, px4, py4)
             彩色(Cy, px1, py1, px2, py2, px3, py3, px4, py4)  ''''''
         End If
         If Mid(可視fl, 3, 1) = "1" Then
             投影変換(x, y, z, px1, py1)
-            投影変換(x - 45, y, z, px2, py2)
-            投影変換(x - 45, y - 45, z, px3, py3)
-            投影変換(x, y - 45, z, px4, py4)
+            投影変換(x - l, y, z, px2, py2)
+            投影変換(x - l, y - l, z, px3, py3)
+            投影変換(x, y - l, z, px4, py4)
             彩色(Cz, px1, py1, px2, py2, px3, py3, px4, py4)  ''''''
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class Form1
                 z0(j).cz = c0(j).cz
             Next
             For j = 0 To 144
-                描画(z0(j).xx * 45, z0(j).yy * 45, z0(j).zz * 45, z0(j).cx, z0(j).cy, z0(j).cz, z0(j).vf)
+                描画(z0(j).xx * l, z0(j).yy * l, z0(j).zz * l, z0(j).cx, z0(j).cy, z0(j).cz, z0(j).vf)
             Next
         Next
     End Sub
@@ -629,7 +629,7 @@ Public Class Form1
                             Handles MyBase.Paint
         Dim j As Integer, i As Integer
         For j = 0 To 144
-            描画(z0(j).xx * 45, z0(j).yy * 45, z0(j).zz * 45, z0(j).cx, z0(j).cy, z0(j).cz, z0(j).vf)
+            描画(z0(j).xx * l, z0(j).yy * l, z0(j).zz * l, z0(j).cx, z0(j).cy, z0(j).cz, z0(j).vf)
         Next
         For i = 0 To 144
             c0(i).cx = z0(i).cx
@@ -672,7 +672,7 @@ Public Class Form1
         Next
 
         For j = 0 To 144
-            描画(z0(j).xx * 45, z0(j).yy * 45, z0(j).zz * 45, z0(j).cx, z0(j).cy, z0(j).cz, z0(j).vf)
+            描画(z0(j).xx * l, z0(j).yy * l, z0(j).zz * l, z0(j).cx, z0(j).cy, z0(j).cz, z0(j).vf)
         Next
         stno = 0
         Label1.Text = ""
