@@ -317,7 +317,6 @@ Public Class Form1
                  ByVal Py4 As Single)
 
         Dim g As Graphics = CreateGraphics()
-        Dim pn As Point()
         Dim pen As New Pen(Color.Black, 2)
         Dim p1 As New Point(CInt(Px1), CInt(Py1))
         Dim p2 As New Point(CInt(Px2), CInt(Py2))
@@ -325,15 +324,14 @@ Public Class Form1
         Dim p4 As New Point(CInt(Px4), CInt(Py4))
         Dim po(3) As Point
         po(0) = p1 : po(1) = p2 : po(2) = p3 : po(3) = p4
-        pn = po
-        g.DrawPolygon(pen, pn)
+        g.DrawPolygon(pen, po)
         Select Case col
-            Case 1 : g.FillPolygon(Brushes.Blue, pn)
-            Case 2 : g.FillPolygon(Brushes.MediumSeaGreen, pn)
-            Case 4 : g.FillPolygon(Brushes.Crimson, pn)
-            Case 5 : g.FillPolygon(Brushes.Coral, pn)
-            Case 6 : g.FillPolygon(Brushes.Yellow, pn)
-            Case 7 : g.FillPolygon(Brushes.White, pn)
+            Case 1 : g.FillPolygon(Brushes.Blue, po)
+            Case 2 : g.FillPolygon(Brushes.MediumSeaGreen, po)
+            Case 4 : g.FillPolygon(Brushes.Crimson, po)
+            Case 5 : g.FillPolygon(Brushes.Coral, po)
+            Case 6 : g.FillPolygon(Brushes.Yellow, po)
+            Case 7 : g.FillPolygon(Brushes.White, po)
         End Select
         pen.Dispose()
         g.Dispose()
